@@ -243,9 +243,9 @@ Encryption.Symmetric.Provider.Rijndael, True)
         RegKey = NewRegKey.CreateSubKey(RegSubKeyName)
         RegKey = Registry.CurrentUser.OpenSubKey("Software\\" & RegSubKeyName)
         firstdate = RegKey.GetValue("UserSettings", "").ToString
-        ' Registry value names are case-insensitive, so this reads the month stored under
-        ' "OperatingSystem".
-        operatingsystem = RegKey.GetValue("operatingsystem", "").ToString
+        ' The month is stored under "OperatingSystem"; read it under that exact name, since
+        ' value names are case-sensitive on some platforms.
+        operatingsystem = RegKey.GetValue("OperatingSystem", "").ToString
         guid = RegKey.GetValue("GUID", "").ToString
         Userid = RegKey.GetValue("USERID", "").ToString
         LocalPath = RegKey.GetValue("LOCALPATH", "").ToString
@@ -387,6 +387,7 @@ Encryption.Symmetric.Provider.Rijndael, True)
         Dim dlg As New dlgReg
         Me.Hide()
         dlg.ShowDialog()
+        Me.Show()
     End Sub
 
     Private Sub unregbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unregbutton.Click

@@ -311,7 +311,7 @@ Module modVarsFunc
             pValue(1) = .numLORUnit
         End With
 
-        With dlgOutput
+        With dlgPuppetOptions
 
             oEnable(0) = .chkEnX
             oEnable(1) = .chkEnY

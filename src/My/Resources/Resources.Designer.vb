@@ -54,5 +54,50 @@ Namespace My.Resources
                 Return CType(obj, Global.System.Drawing.Bitmap)
             End Get
         End Property
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Audio() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Audio", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Record() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Record", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Stop_pressed() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Stop_pressed", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Replay() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Replay", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property Export() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Export", resourceCulture)
+                Return CType(obj, Global.System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -1,0 +1,52 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Shared test plumbing: the trial registry, private calls and message boxes.</summary>
+Module Helpers
+    ''' <summary>Removes the trial's registry key, then writes the given values.</summary>
+    Sub PrepareRegistry(ByVal f As frmReg, ByVal values As Dictionary(Of String, String))
+        Registry.CurrentUser.DeleteSubKeyTree("Software\" & f.RegSubKeyName, False)
+        Dim key = Registry.CurrentUser.CreateSubKey("Software\" & f.RegSubKeyName)
+        For Each kv In values
+            key.SetValue(kv.Key, kv.Value)
+        Next
+        key.Close()
+    End Sub
+
+    Function ReadRegistry(ByVal f As frmReg, ByVal name As String) As String
+        Using key = Registry.CurrentUser.OpenSubKey("Software\" & f.RegSubKeyName)
+            Return key.GetValue(name, "").ToString
+        End Using
+    End Function
+
+    Sub CallPrivate(ByVal target As Object, ByVal name As String, ParamArray args As Object())
+        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action while a timer answers every other open form (message boxes, dialogs) with
+    ''' answer; returns the titles of the forms it answered.
+    ''' </summary>
+    Function Answering(ByVal action As Action, Optional ByVal answer As Func(Of Form, Boolean) = Nothing) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not before.Contains(f) AndAlso f.Visible Then
+                                       before.Add(f)
+                                       If answer Is Nothing OrElse answer(f) Then
+                                           seen.Add(f.Text)
+                                           f.Close()
+                                       End If
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+        End Try
+        Return seen
+    End Function
+End Module
