@@ -9,7 +9,7 @@ Public Class clsInstaller : Inherits Installer
 
         ' Runs once uninstall has finished and hands the address to the shell, which opens it in
         ' the default browser.
-        System.Diagnostics.Process.Start("http://www.WelroNex.example/Uninstall/TrackSkull.html")
+        OpenBrowser("http://www.WelroNex.example/Uninstall/TrackSkull.html")
 
     End Sub
 End Class

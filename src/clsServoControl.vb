@@ -153,7 +153,7 @@ Public Class clsServoControl
                 openPort = True
             End With
             ' Drops any bytes already waiting in the receive buffer.
-            _port.ReadExisting()
+            _port.DiscardInBuffer()
 
         End If
     End Function

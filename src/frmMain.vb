@@ -28,4 +28,12 @@ Partial Public Class frmMain
     Private trackIR As clsTrackIR
 #End Region
 
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Initialize()
+    End Sub
+
+    Private Sub TestCommunicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestCommunicationToolStripMenuItem.Click
+        frmTest.ShowDialog()
+    End Sub
+
 End Class

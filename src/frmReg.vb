@@ -380,7 +380,7 @@ Encryption.Symmetric.Provider.Rijndael, True)
     End Sub
 
     Private Sub buybutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buybutton.Click
-        Process.Start(BuyNowURL)
+        OpenBrowser(BuyNowURL)
     End Sub
 
     Private Sub unlockbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unlockbutton.Click

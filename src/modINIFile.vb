@@ -3,12 +3,12 @@ Imports Microsoft.VisualBasic
 
 ''' <summary>
 ''' Every file name passed to ReadKey and WriteKey is resolved against strINIFilePath. That path is
-''' the parent folder of the per-user app data path, with a trailing backslash and one folder name
+''' the parent folder of the per-user app data path, with a trailing separator and one folder name
 ''' substituted.
 ''' </summary>
 Module modINIFile
     ''Gets INI file containg all paths
-    Public strINIFilePath As String = (Application.UserAppDataPath.Substring(0, Application.UserAppDataPath.LastIndexOf("\")) + "\").Replace("WelroNex", "RennoRen")
+    Public strINIFilePath As String = (Application.UserAppDataPath.Substring(0, Application.UserAppDataPath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + IO.Path.DirectorySeparatorChar).Replace("WelroNex", "RennoRen")
     Public Declare Auto Function GetPrivateProfileString Lib "kernel32" (ByVal lpAppName _
       As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString _
       As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
@@ -36,6 +36,7 @@ Module modINIFile
     ''' The API's result is discarded, so a failed write is not reported to the caller.
     ''' </summary>
     Public Sub WriteKey(ByVal strINIFileName As String, ByVal strSection As String, ByVal strKey As String, ByVal strValue As String)
+        IO.Directory.CreateDirectory(strINIFilePath)
         Call WritePrivateProfileStringA(strSection, strKey, strValue, strINIFilePath + strINIFileName)
     End Sub
 

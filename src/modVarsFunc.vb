@@ -497,6 +497,17 @@ Module modVarsFunc
         Return "N/A"
     End Function
     ''' <summary>
+    ''' Opens the address in the desktop's browser. Mono on Linux finds xdg-open for a URL but
+    ''' never runs it, so there xdg-open is called directly.
+    ''' </summary>
+    Public Sub OpenBrowser(ByVal url As String)
+        Try
+            Process.Start(url)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", url)
+        End Try
+    End Sub
+    ''' <summary>
     ''' Created unbound when the module loads and shared by all senders.
     ''' </summary>
     Public udpClient As New UdpClient   'For sending

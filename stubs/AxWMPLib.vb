@@ -9,7 +9,7 @@ Namespace AxWMPLib
 
         Public Property OcxState As AxHost.State
         Public Property URL As String = ""
-        Public ReadOnly Ctlcontrols As New Controls()
+        Public ReadOnly Ctlcontrols As New PlayerControls()
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -17,7 +17,7 @@ Namespace AxWMPLib
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        Public Class Controls
+        Public Class PlayerControls
             Private ReadOnly _clock As New Diagnostics.Stopwatch()
 
             Public Sub play()

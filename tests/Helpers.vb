@@ -50,3 +50,34 @@ Module Helpers
         Return seen
     End Function
 End Module
+
+''' <summary>The serial board stand-in: a socat pseudo-terminal that logs what it receives in hex.</summary>
+Public Class Board
+    Implements IDisposable
+    Public ReadOnly Port As String = IO.Path.Combine(IO.Path.GetTempPath(), "tsboard" & Guid.NewGuid().ToString("N").Substring(0, 6))
+    Private ReadOnly _log As String = Port & ".log"
+    Private ReadOnly _socat As Process
+
+    Public Sub New()
+        _socat = Process.Start(New ProcessStartInfo("sh", "-c ""exec socat -u -x pty,raw,echo=0,link=" & Port & " OPEN:/dev/null 2>>" & _log & """") With {.UseShellExecute = False})
+        For i As Integer = 1 To 50
+            If IO.File.Exists(Port) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
+    ''' <summary>Every byte received so far, as hex.</summary>
+    Public Function Received() As String
+        Threading.Thread.Sleep(300)
+        Return String.Join(" ", IO.File.ReadAllLines(_log).Where(Function(l) l.StartsWith(" ")).Select(Function(l) l.Trim()))
+    End Function
+
+    Public Sub Clear()
+        Threading.Thread.Sleep(300)
+        IO.File.WriteAllText(_log, "")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not _socat.HasExited Then _socat.Kill()
+    End Sub
+End Class

@@ -67,6 +67,7 @@ Public Class StartTests
                                  If TypeOf w Is frmMain Then controls = w.Controls.Count
                                  Return True
                              End Function)
+        Application.DoEvents() ' takes the quit that LoadProgramUnreg's Application.Exit posts
         Assert.Contains("TrackSkull - Head & Joystick Motion Capture for Animate Props", seen)
         Assert.Equal(20, controls)
     End Sub
