@@ -81,3 +81,25 @@ Public Class Board
         If Not _socat.HasExited Then _socat.Kill()
     End Sub
 End Class
+
+''' <summary>The browser stand-in (stubs/browser/xdg-open) first on PATH, writing to its own log.</summary>
+Public Class Browser
+    Private ReadOnly log As String = IO.Path.GetTempFileName()
+
+    Public Sub New()
+        Dim dir = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "browser"))
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(dir) Then
+            Environment.SetEnvironmentVariable("PATH", dir & ":" & Environment.GetEnvironmentVariable("PATH"))
+        End If
+        Environment.SetEnvironmentVariable("TRACKSKULL_BROWSER_LOG", log)
+    End Sub
+
+    ''' <summary>The address handed over, once the browser has written it.</summary>
+    Public Function Opened() As String
+        For i As Integer = 1 To 30
+            If IO.File.ReadAllText(log) <> "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return IO.File.ReadAllText(log).Trim()
+    End Function
+End Class

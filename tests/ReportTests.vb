@@ -26,7 +26,7 @@ Public Class ReportTests
                          End Function)
     End Function
 
-    Private Shared Function StartServer(ByVal port As Integer, ByVal output As Text.StringBuilder) As Process
+    Friend Shared Function StartServer(ByVal port As Integer, ByVal output As Text.StringBuilder) As Process
         Dim p = Process.Start(New ProcessStartInfo("mono", "CrashServer.exe " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         AddHandler p.OutputDataReceived, Sub(s, e)
                                              SyncLock output
