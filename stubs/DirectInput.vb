@@ -13,7 +13,6 @@ Namespace Microsoft.DirectX.DirectInput
 
     Public Class DeviceInstance
         Public InstanceGuid As Guid
-        Public InstanceName As String
     End Class
 
     Public Class Manager
@@ -21,7 +20,7 @@ Namespace Microsoft.DirectX.DirectInput
             Dim found As New List(Of DeviceInstance)
             Dim file As String = Environment.GetEnvironmentVariable("TRACKSKULL_JOYSTICK")
             If Not String.IsNullOrEmpty(file) AndAlso System.IO.File.Exists(file) Then
-                found.Add(New DeviceInstance With {.InstanceGuid = Guid.Empty, .InstanceName = System.IO.Path.GetFileNameWithoutExtension(file)})
+                found.Add(New DeviceInstance With {.InstanceGuid = Guid.Empty})
             End If
             Return found
         End Function

@@ -1,7 +1,7 @@
-' Stand-in for the crash report server (a server that can't be had here): an HttpListener, reached at
-' 127.0.0.1 on the port given as the first argument (default 8089). It prints the posted
-' MailEmail, MailSubject and MailMessage fields of each request and answers "Report received".
-' The program reaches it through http_proxy=http://127.0.0.1:PORT with its own address unchanged.
+' Stand-in for the crash report server (a server that can't be had here): an HttpListener on the
+' port given as the first argument (default 8089). It prints the posted MailEmail, MailSubject and
+' MailMessage fields of each request and answers "Report received". The program reaches it at
+' 127.0.0.1 through http_proxy=http://127.0.0.1:PORT, with its own address unchanged.
 Imports System
 Imports System.IO
 Imports System.Net
