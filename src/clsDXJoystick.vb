@@ -9,12 +9,6 @@ Public Class clsDXJoystick
     Public Axis(2) As Integer
     Public Buttons(2) As Boolean
 
-    Public ReadOnly Property isConnected() As Boolean
-        Get
-            Return _device IsNot Nothing
-        End Get
-    End Property
-
     ''' <summary>Returns False when no game controller is attached or it can't be acquired.</summary>
     Public Function connect() As Boolean
         Dim found = Manager.GetDevices(DeviceClass.GameControl, EnumDevicesFlags.AttachedOnly)
