@@ -274,16 +274,35 @@ Partial Public Class frmMain
         If bolPuppet Then
             tmrPuppet.Stop()
             bolPuppet = False
+            If IsBoC() AndAlso pEnable(10).Checked Then servoController.toggleBattleSwitch_Off(CInt(pServo(10).Value))
+            If IsBoC() AndAlso pEnable(9).Checked Then
+                servoController.toggleBOC8bit(CInt(pServo(9).Value), 0)
+                servoController.sendDMX()
+            End If
+            If servoController.selectedCard.StartsWith("LOR") Then servoController.LORStop()
             servoController.closePort()
+            If pEnable(12).Checked Then TellHelmsman(HelmsmanResume)
             lblStatus.Text = "Currently not connected..."
             btnConnect.Text = "Connect"
         ElseIf frmTest.ConnectController(cmbCard, cmbCOMPort, cmbBaudRate, servoController) Then
+            If IsBoC() AndAlso pEnable(9).Checked Then
+                servoController.toggleBOC8bit(CInt(pServo(9).Value), 255)
+                servoController.sendDMX()
+            End If
+            If IsBoC() AndAlso pEnable(10).Checked Then servoController.toggleBattleSwitch_On(CInt(pServo(10).Value))
+            If servoController.selectedCard.StartsWith("LOR") Then servoController.LORStart()
+            If pEnable(12).Checked Then TellHelmsman(HelmsmanStop)
             bolPuppet = True
             lblStatus.Text = "Connected to " & cmbCard.Text & " on " & cmbCOMPort.Text
             btnConnect.Text = "Disconnect"
             tmrPuppet.Start()
         End If
     End Sub
+
+    ''' <summary>The power relay and the BattleSwitch are options of the Talnoren BoC only.</summary>
+    Private Function IsBoC() As Boolean
+        Return servoController.selectedCard = "DMX BoC"
+    End Function
 
     Private Sub btnPuppetOptions_Click(sender As Object, e As EventArgs) Handles btnPuppetOptions.Click
         dlgPuppetOptions.ShowDialog(Me)
@@ -323,6 +342,8 @@ Partial Public Class frmMain
             If pEnable(i).Checked Then servoController.moveOneServo(CInt(pServo(i).Value), ChannelPosition(i, ChannelValue(i)))
         Next
         If servoController.selectedCard.StartsWith("DMX") Then servoController.sendDMX()
+        ' LOR's heartbeat.
+        If servoController.selectedCard.StartsWith("LOR") Then servoController.LORPing()
     End Sub
 #End Region
 
@@ -445,6 +466,8 @@ Partial Public Class frmMain
     Private Sub EyeColor_Click(sender As Object, e As EventArgs) Handles RedROr1ToolStripMenuItem.Click, GreenGOr2ToolStripMenuItem.Click,
         BlueBOr3ToolStripMenuItem.Click, AmberAOr4ToolStripMenuItem.Click, OrangeOOr5ToolStripMenuItem.Click, CyanCOr6ToolStripMenuItem.Click,
         MagentaMOr7ToolStripMenuItem.Click, PurplePOr8ToolStripMenuItem.Click, TealTOr9ToolStripMenuItem.Click, BlackBOr0ToolStripMenuItem.Click
+        ' The eye acts only while Eye Color is enabled in Servo Settings.
+        If Not pEnable(11).Checked Then Return
         Dim items() As ToolStripMenuItem = {RedROr1ToolStripMenuItem, GreenGOr2ToolStripMenuItem, BlueBOr3ToolStripMenuItem, AmberAOr4ToolStripMenuItem,
             OrangeOOr5ToolStripMenuItem, CyanCOr6ToolStripMenuItem, MagentaMOr7ToolStripMenuItem, PurplePOr8ToolStripMenuItem, TealTOr9ToolStripMenuItem,
             BlackBOr0ToolStripMenuItem}
@@ -460,17 +483,35 @@ Partial Public Class frmMain
     Private Sub EyeBrightness_Click(sender As Object, e As EventArgs) Handles Off0ToolStripMenuItem.Click, SlowStrobe1ToolStripMenuItem.Click,
         FastStrobe2ToolStripMenuItem.Click, Dimmest3ToolStripMenuItem.Click, Dimmer4ToolStripMenuItem.Click, Dim5ToolStripMenuItem.Click,
         Moderate6ToolStripMenuItem.Click, Bright7ToolStripMenuItem.Click, Brighter8ToolStripMenuItem.Click, Brightest9ToolStripMenuItem.Click
+        If Not pEnable(11).Checked Then Return
         Dim text As String = CType(sender, ToolStripMenuItem).Text
         Dim n As Integer = CInt(text.Substring(text.IndexOf("(") + 1, 1))
         servoController.setEyeBrightness(CInt(pServo(11).Value), CInt(n * pValue(0).Value / 9))
         servoController.sendDMX()
         lblBright.Text = CStr(n)
     End Sub
+
+    ''' <summary>
+    ''' A letter or digit (top row or keypad) does what the eye item with that key in its text does.
+    ''' The key is left unhandled, so the window's fields still get it.
+    ''' </summary>
+    Private Sub frmMain_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        Dim code As Integer = CInt(e.KeyCode)
+        If e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then code -= Keys.NumPad0 - Keys.D0
+        Dim key As String = "(" & ChrW(code) & ")"
+        For Each menu As ToolStripMenuItem In {ToolStripMenuItem1, BrightnessKeyToolStripMenuItem}
+            For Each item As ToolStripItem In menu.DropDownItems
+                If item.Text.EndsWith(key) Then item.PerformClick()
+            Next
+        Next
+    End Sub
 #End Region
 
 #Region "Menus"
     Private Sub TestCommunicationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestCommunicationToolStripMenuItem.Click
-        frmTest.ShowDialog()
+        Using test As New frmTest
+            test.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click

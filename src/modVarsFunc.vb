@@ -511,6 +511,15 @@ Module modVarsFunc
     ''' Created unbound when the module loads and shared by all senders.
     ''' </summary>
     Public udpClient As New UdpClient   'For sending
+    ''' <summary>Helmsman, another program on this machine, listens on this UDP port for these messages.</summary>
+    Public Const HelmsmanPort As Integer = 7350
+    Public Const HelmsmanStop As String = "STOP"
+    Public Const HelmsmanResume As String = "RESUME"
+
+    Public Sub TellHelmsman(ByVal message As String)
+        Dim bytes() As Byte = System.Text.Encoding.ASCII.GetBytes(message)
+        udpClient.Send(bytes, bytes.Length, "127.0.0.1", HelmsmanPort)
+    End Sub
 
     ''' <summary>
     ''' Posts the fields as an HTML form through WebClient.UploadValues. Network errors propagate to

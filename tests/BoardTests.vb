@@ -122,8 +122,14 @@ Public Class BoardTests
     Sub FileTestCommunicationOpensTheTestWindow()
         Dim m As New frmMain
         m.Show()
-        Dim seen = Answering(Sub() m.TestCommunicationToolStripMenuItem.PerformClick())
+        Dim shown As Form = Nothing
+        Answering(Sub() m.TestCommunicationToolStripMenuItem.PerformClick(), Function(w)
+                                                                                 shown = w
+                                                                                 Return True
+                                                                             End Function)
         m.Close()
-        Assert.Contains("Test Communication", seen)
+        Assert.Equal("Test Communication", shown.Text)
+        ' Closed and disposed at once, not left to the finalizer.
+        Assert.True(shown.IsDisposed)
     End Sub
 End Class

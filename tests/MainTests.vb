@@ -189,23 +189,87 @@ Public Class MainTests
         audioLoaded = False
     End Sub
 
-    <Fact>
-    Sub EyeColourAndBrightnessReachTheDmxChannels()
+    ''' <summary>Each DMX frame written so far, by channel.</summary>
+    Private Function DmxFrames() As List(Of Integer())
+        Return IO.File.ReadAllLines(IO.Path.Combine(dir, "dmx.log")).Where(Function(l) l.StartsWith("W ")).Select(
+            Function(l) l.Substring(l.IndexOf(":") + 1).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(h) Convert.ToInt32(h, 16)).ToArray()).ToList()
+    End Function
+
+    Private Function ConnectedToBoC() As frmMain
         Dim f = Opened()
-        Dim ports = Ctl(Of ComboBox)(f, "cmbCOMPort")
-        ports.SelectedItem = "ENTTEC_Open"
+        Ctl(Of ComboBox)(f, "cmbCOMPort").SelectedItem = "ENTTEC_Open"
         f.cmbCard.SelectedItem = "DMX BoC"
         f.btnConnect.PerformClick()
         f.tmrPuppet.Stop()
+        Return f
+    End Function
+
+    <Fact>
+    Sub EyeKeysReachTheDmxChannelsOnlyWhileTheEyeIsEnabled()
+        Dim f = ConnectedToBoC()
         pServo(11).Value = 23
-        f.AmberAOr4ToolStripMenuItem.PerformClick()
-        f.Bright7ToolStripMenuItem.PerformClick()
+        CallPrivate(f, "OnKeyDown", New KeyEventArgs(Keys.A))
+        CallPrivate(f, "OnKeyDown", New KeyEventArgs(Keys.D7))
+        Assert.Equal("0", f.lblBright.Text)
+        pEnable(11).Checked = True
+        CallPrivate(f, "OnKeyDown", New KeyEventArgs(Keys.A))
+        CallPrivate(f, "OnKeyDown", New KeyEventArgs(Keys.NumPad7))
+        pEnable(11).Checked = False
         f.btnConnect.PerformClick()
-        Dim last = IO.File.ReadAllLines(IO.Path.Combine(dir, "dmx.log")).Last(Function(l) l.StartsWith("W "))
-        Dim b = last.Substring(last.IndexOf(":") + 1).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(h) Convert.ToInt32(h, 16)).ToArray()
+        Dim b = DmxFrames().Last()
         Assert.Equal({198, 255, 191, 0}, {b(23), b(24), b(25), b(26)})
         Assert.Equal("7", f.lblBright.Text)
         Assert.Equal(Color.FromArgb(255, 191, 0).ToArgb(), f.lblBright.BackColor.ToArgb())
+    End Sub
+
+    <Fact>
+    Sub BoCConnectSwitchesTheRelayAndBattleSwitchOnThenOff()
+        pEnable(9).Checked = True : pServo(9).Value = 5
+        pEnable(10).Checked = True : pServo(10).Value = 38
+        Dim f = ConnectedToBoC()
+        f.btnConnect.PerformClick()
+        pEnable(9).Checked = False : pEnable(10).Checked = False
+        ' The relay on channel 5; the BattleSwitch's 16-bit position on channels 38 and 39.
+        Dim ramp = Enumerable.Range(0, 21).Select(Function(i) 250 + 50 * i)
+        Dim expected = {"255/0"}.Concat(ramp.Select(Function(v) "255/" & v)).Concat(ramp.Reverse().Select(Function(v) "255/" & v)).Concat({"0/250"})
+        Assert.Equal(expected, DmxFrames().Select(Function(b) b(5) & "/" & (b(38) * 256 + b(39))))
+        IO.File.Delete(IO.Path.Combine(dir, "dmx.log"))
+        f.btnConnect.PerformClick()
+        f.btnConnect.PerformClick()
+        Assert.All(DmxFrames(), Sub(b) Assert.Equal({0, 0, 0}, {b(5), b(38), b(39)}))
+    End Sub
+
+    <Fact>
+    Sub HelmsmanIsToldToStopAtConnectAndResumeAtDisconnect()
+        Using helmsman As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Loopback, HelmsmanPort))
+            helmsman.Client.ReceiveTimeout = 2000
+            Dim f = ConnectedToBoC()
+            f.btnConnect.PerformClick()
+            pEnable(12).Checked = True
+            f.btnConnect.PerformClick()
+            f.btnConnect.PerformClick()
+            pEnable(12).Checked = False
+            Dim from As Net.IPEndPoint = Nothing
+            Assert.Equal(HelmsmanStop, Text.Encoding.ASCII.GetString(helmsman.Receive(from)))
+            Assert.Equal(HelmsmanResume, Text.Encoding.ASCII.GetString(helmsman.Receive(from)))
+            Assert.Equal(0, helmsman.Available)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub LorStartsPingsEachTickAndStops()
+        Using board As New Board
+            Dim f = Opened()
+            Dim ports = Ctl(Of ComboBox)(f, "cmbCOMPort")
+            ports.Items.Add(board.Port)
+            ports.SelectedItem = board.Port
+            f.cmbCard.SelectedItem = "LOR"
+            f.btnConnect.PerformClick()
+            f.tmrPuppet.Stop()
+            CallPrivate(f, "tmrPuppet_Tick", f, EventArgs.Empty)
+            f.btnConnect.PerformClick()
+            Assert.Equal("00 01 33 80 13 00 ff 81 56 00 00 01 41 00 00", board.Received())
+        End Using
     End Sub
 
     <Fact>
