@@ -214,14 +214,16 @@ Public Class clsTrackIR
 
 
         sender.Items.Add("None")
-        ' The camera is only assigned here; opening and starting happen in selectedCameraChanged.
+        ' The camera is assigned here; restoring the selection has the list's handler open and
+        ' start it in selectedCameraChanged.
         If oCameraCollection.Count > 0 Then oCamera = oCameraCollection.Item(tNewCam)
+        sender.SelectedIndex = tNewCam
 
     End Sub
 
     Public Sub drawIR(ByVal intHandle As Integer)
 
-        If Not oCameraFrame Is Nothing Then
+        If Not oCameraFrame Is Nothing AndAlso Not oCamera Is Nothing Then
             oCamera.DrawFrame(oCameraFrame, intHandle)
         End If
 

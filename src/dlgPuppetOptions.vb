@@ -89,10 +89,16 @@ Public Class dlgPuppetOptions
         txtDfltJS3.Validating, txtMinJSB1.Validating, txtMaxJSB1.Validating, txtMinJSB2.Validating, txtMaxJSB2.Validating, _
         txtMinJSB3.Validating, txtMaxJSB3.Validating
 
-        ' IsNumeric is checked first so CInt cannot throw, and cancelling keeps focus in the box
-        ' until it holds a number.
+        ' IsNumeric is checked first and a value past the Integer range is refused, so CInt cannot
+        ' throw, and cancelling keeps focus in the box until it holds a number.
         If Not IsNumeric(sender.text) Then
             MessageBox.Show("Value must be numeric")
+            e.Cancel = True
+            Exit Sub
+        End If
+
+        If Math.Abs(CDbl(sender.text)) > Integer.MaxValue Then
+            MessageBox.Show("Value is too large.")
             e.Cancel = True
             Exit Sub
         End If

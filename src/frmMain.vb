@@ -43,12 +43,9 @@ Partial Public Class frmMain
         mainCube = New Cube(100)
         drawOrigin = New Point(PictureBox1.Width \ 2, PictureBox1.Height \ 2)
         frmTest.FillPorts(cmbCOMPort, servoController)
-        fillingCameras = True
+        ' Selects and starts the first camera, or "None" when there is none.
         trackIR.OnNewCamera(cmbCamera)
-        fillingCameras = False
         RestoreSettings()
-        ' The first camera, or "None" when there is none.
-        cmbCamera.SelectedIndex = 0
         updateCube(Me)
     End Sub
 

@@ -32,7 +32,7 @@ Module modVarsFunc
     Public iFilterHT As Integer '0
     Public iFilterJS As Integer '3
     Public iRatio As Integer
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     '#########################
     '## Debug
     Public debugToFile As Boolean = False
@@ -522,19 +522,21 @@ Module modVarsFunc
     End Sub
 
     ''' <summary>
-    ''' Posts the fields as an HTML form through WebClient.UploadValues. Network errors propagate to
-    ''' the caller as exceptions.
+    ''' Posts the fields as an HTML form through WebClient.UploadValues and returns True once the
+    ''' server has answered. Network errors propagate to the caller as exceptions.
     ''' </summary>
     Public Function SendEmail(Email As String, Subject As String, Message As String, Optional HTML As String = " ") As Boolean
-        Dim wb As New Net.WebClient
-        Dim data = New System.Collections.Specialized.NameValueCollection()
-        data.Add("MailEmail", Email)
-        data.Add("MailSubject", Subject)
-        data.Add("MailMessage", Message)
-        data.Add("MailHTML", Message)
-        Dim response = wb.UploadValues("http://www.crashreports.example/MBsendcrash.php", data)
-        ' Chr(13) puts the response on a new line. The reply bytes are decoded as ASCII.
-        DebugWriteLine("Response received was :" & Chr(13) & "" & System.Text.Encoding.ASCII.GetString(response))
+        Using wb As New Net.WebClient
+            Dim data = New System.Collections.Specialized.NameValueCollection()
+            data.Add("MailEmail", Email)
+            data.Add("MailSubject", Subject)
+            data.Add("MailMessage", Message)
+            data.Add("MailHTML", HTML)
+            Dim response = wb.UploadValues("http://www.crashreports.example/MBsendcrash.php", data)
+            ' Chr(13) puts the response on a new line. The reply bytes are decoded as ASCII.
+            DebugWriteLine("Response received was :" & Chr(13) & "" & System.Text.Encoding.ASCII.GetString(response))
+        End Using
+        Return True
     End Function
 
 End Module

@@ -43,6 +43,8 @@ Public Class BoardTests
             If round = 2 Then
                 f.txtServo.Text = ""
                 Assert.Equal({"Missing values"}, Answering(Sub() f.btnGo.PerformClick()).ToArray())
+                f.txtServo.Text = "2" : f.txtPosition.Text = "abc"
+                Assert.Equal({"Invalid values"}, Answering(Sub() f.btnGo.PerformClick()).ToArray())
             End If
             f.btnDisconnect.PerformClick()
         Next

@@ -57,11 +57,24 @@ Public Class MainTests
         f.cmbFilterHT.SelectedIndex = 3
         f.tbSmoothing.Value = 4
         Assert.Equal({2, 3, 4}, {iRatio, iFilterHT, intSmooth})
+        ' A device arrives: the list is rebuilt, and the camera stays chosen and sends frames.
+        Dim ir = CType(GetType(frmMain).GetField("trackIR", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), clsTrackIR)
+        CallPrivate(ir, "CameraCollection_DeviceArrival", New Object() {Nothing})
+        Assert.Equal("head", f.cmbCamera.Text)
+        valueX_Yaw = 99
+        Run(300)
+        Assert.InRange(valueX_Yaw, -2.0, 2.0)
         ' "None" leaves no camera running: the frames stop.
         f.cmbCamera.SelectedIndex = f.cmbCamera.Items.Count - 1
         frameCountTMR = 0
         Run(300)
         Assert.Equal(0L, frameCountTMR)
+        ' The camera is removed: the last frame is still held, and a redraw draws nothing.
+        Environment.SetEnvironmentVariable("TRACKSKULL_TRACKIR", Nothing)
+        CallByName(GetType(clsTrackIR).GetProperty("oCameraCollection", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ir), "Enum", CallType.Method)
+        CallPrivate(ir, "CameraCollection_DeviceRemoval", New Object() {Nothing})
+        Assert.Equal({"None"}, f.cmbCamera.Items.Cast(Of String)().ToArray())
+        ir.drawIR(f.Panel1.Handle.ToInt32)
     End Sub
 
     <Fact>

@@ -4,17 +4,12 @@ Public Class ReportTests
     Private Shared Function Reporting(ByVal answer As String) As List(Of String)
         Dim boom As Exception = Nothing
         Initialize()
-        Dim f As New frmTest
-        f.Show()
         Try
-            ' What the user does: letters in Position.
-            f.txtServo.Text = "1" : f.txtPosition.Text = "abc"
-            CallPrivate(f, "btnGo_Click", f, EventArgs.Empty)
-        Catch ex As Reflection.TargetInvocationException
-            boom = ex.InnerException
+            ' An error such as a conversion of letters to a number.
+            Dim n As Integer = CInt("abc")
+        Catch ex As InvalidCastException
+            boom = ex
         End Try
-        f.Close()
-        Assert.NotNull(boom)
         Return Answering(Sub() Call New clsThreadExceptionHandler().GenerateReport(boom),
                          Function(w)
                              If w.Text = "Critical Error" Then
