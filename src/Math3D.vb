@@ -5,46 +5,46 @@
 Public Class Math3D
 
     Public Shared Function RotateX(ByVal point3D As Point3D, ByVal degrees As Double) As Point3D
-        Dim tempdegrees As Double
+        Dim radians As Double
         Dim x As Double
         Dim y As Double
         Dim z As Double
 
         ' Degrees to radians: 90 becomes pi/2. Results carry rounding, e.g. RotateX((0,1,0), 90)
         ' gives about (0, 6E-17, -1).
-        tempdegrees = (Math.PI * degrees) / 180.0
+        radians = (Math.PI * degrees) / 180.0
         x = point3D.X
-        y = (point3D.Y * Math.Cos(tempdegrees)) + (point3D.Z * Math.Sin(tempdegrees))
-        z = (point3D.Y * -Math.Sin(tempdegrees)) + (point3D.Z * Math.Cos(tempdegrees))
+        y = (point3D.Y * Math.Cos(radians)) + (point3D.Z * Math.Sin(radians))
+        z = (point3D.Y * -Math.Sin(radians)) + (point3D.Z * Math.Cos(radians))
         Return New Point3D(x, y, z)
 
     End Function
 
     Public Shared Function RotateY(ByVal point3D As Point3D, ByVal degrees As Double) As Point3D
-        Dim tempdegrees As Double
+        Dim radians As Double
         Dim x As Double
         Dim y As Double
         Dim z As Double
 
-        tempdegrees = (Math.PI * degrees) / 180.0
+        radians = (Math.PI * degrees) / 180.0
         ' Example: RotateY((1,0,0), 90) gives about (0, 0, -1).
-        x = (point3D.X * Math.Cos(tempdegrees)) + (point3D.Z * Math.Sin(tempdegrees))
+        x = (point3D.X * Math.Cos(radians)) + (point3D.Z * Math.Sin(radians))
         y = point3D.Y
-        z = (point3D.X * -Math.Sin(tempdegrees)) + (point3D.Z * Math.Cos(tempdegrees))
+        z = (point3D.X * -Math.Sin(radians)) + (point3D.Z * Math.Cos(radians))
         Return New Point3D(x, y, z)
 
     End Function
 
     Public Shared Function RotateZ(ByVal point3D As Point3D, ByVal degrees As Double) As Point3D
-        Dim tempdegrees As Double
+        Dim radians As Double
         Dim x As Double
         Dim y As Double
         Dim z As Double
 
-        tempdegrees = (Math.PI * degrees) / 180.0
+        radians = (Math.PI * degrees) / 180.0
         ' Example: RotateZ((1,0,0), 90) gives about (0, -1, 0).
-        x = (point3D.X * Math.Cos(tempdegrees)) + (point3D.Y * Math.Sin(tempdegrees))
-        y = (point3D.X * -Math.Sin(tempdegrees)) + (point3D.Y * Math.Cos(tempdegrees))
+        x = (point3D.X * Math.Cos(radians)) + (point3D.Y * Math.Sin(radians))
+        y = (point3D.X * -Math.Sin(radians)) + (point3D.Y * Math.Cos(radians))
         z = point3D.Z
         Return New Point3D(x, y, z)
 
@@ -54,13 +54,13 @@ Public Class Math3D
     ''' Shifts by newOrigin minus oldOrigin. With old (0,0,0) and new (1,2,3), (5,5,5) becomes
     ''' (6,7,8). The passed point itself is changed and returned.
     ''' </summary>
-    Public Shared Function Translate(ByVal points3D As Point3D, ByVal oldOrigin As Point3D, ByVal newOrigin As Point3D) As Point3D
+    Public Shared Function Translate(ByVal point3D As Point3D, ByVal oldOrigin As Point3D, ByVal newOrigin As Point3D) As Point3D
         Dim walkVector As Point3D = New Point3D(newOrigin.X - oldOrigin.X, newOrigin.Y - oldOrigin.Y, newOrigin.Z - oldOrigin.Z)
-        points3D.X += walkVector.X
-        points3D.Y += walkVector.Y
-        points3D.Z += walkVector.Z
+        point3D.X += walkVector.X
+        point3D.Y += walkVector.Y
+        point3D.Z += walkVector.Z
 
-        Return points3D
+        Return point3D
 
     End Function
 
@@ -121,22 +121,22 @@ Public Class Math3D
         ''' <summary>
         ''' The Integer and Single overloads widen to the Double fields.
         ''' </summary>
-        Public Sub New(ByVal x__1 As Integer, ByVal y__2 As Integer, ByVal z__3 As Integer)
-            X = x__1
-            Y = y__2
-            Z = z__3
+        Public Sub New(ByVal x As Integer, ByVal y As Integer, ByVal z As Integer)
+            Me.X = x
+            Me.Y = y
+            Me.Z = z
         End Sub
 
-        Public Sub New(ByVal x__1 As Single, ByVal y__2 As Single, ByVal z__3 As Single)
-            X = x__1
-            Y = y__2
-            Z = z__3
+        Public Sub New(ByVal x As Single, ByVal y As Single, ByVal z As Single)
+            Me.X = x
+            Me.Y = y
+            Me.Z = z
         End Sub
 
-        Public Sub New(ByVal x__1 As Double, ByVal y__2 As Double, ByVal z__3 As Double)
-            X = x__1
-            Y = y__2
-            Z = z__3
+        Public Sub New(ByVal x As Double, ByVal y As Double, ByVal z As Double)
+            Me.X = x
+            Me.Y = y
+            Me.Z = z
         End Sub
 
         Public Sub New()
