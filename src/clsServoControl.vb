@@ -501,12 +501,9 @@ Public Class clsServoControl
         Dim myBit(12) As Integer
         Dim lowBit(6), highBit(5) As Integer
         Dim lowVal, highVal As Integer
-        Dim bitCheck(12) As String
         Dim bitCheckVal As Integer = 4096
         Dim bytesLow As Byte()
         Dim bytesHigh As Byte()
-        Dim highWordValue As Integer
-        Dim bytesBit As Byte()
         Dim bytesSpeed As Byte()
         Dim bytesServo As Byte()
 
@@ -518,7 +515,6 @@ Public Class clsServoControl
             If ServoPos >= bitCheckVal Then
                 myBit(i) = 1
                 ServoPos = ServoPos - bitCheckVal
-                bitCheck(i) = "1"
             End If
             bitCheckVal = bitCheckVal / 2
         Next
@@ -557,18 +553,10 @@ Public Class clsServoControl
         Next
 
         ' Change values found to bytes
-        bytesLow = BitConverter.GetBytes(highVal)
-        bytesHigh = BitConverter.GetBytes(lowVal)
-
-        ' set high bit of low word
-        highWordValue = 0
-        If ServoPos > 127 Then
-            highWordValue = 1
-            ServoPos = ServoPos - 128
-        End If
+        bytesHigh = BitConverter.GetBytes(highVal)
+        bytesLow = BitConverter.GetBytes(lowVal)
 
         ' Get rest of bytes needed for move command
-        bytesBit = BitConverter.GetBytes(highWordValue)
         ' moveOneServo always passes 0 here, so the speed packet always carries 0.
         bytesSpeed = BitConverter.GetBytes(ServoSpeed)
         bytesServo = BitConverter.GetBytes(ServoNumber)
@@ -584,7 +572,7 @@ Public Class clsServoControl
             ' The final stage is to send the target position.  For some reason
             ' the write command works at this level and ignores the speed byte
             ' that is retained.
-            .Write(New Byte() {&H80, &H1, &H4, bytesServo(0), bytesLow(0), bytesHigh(0)}, 0, 6)
+            .Write(New Byte() {&H80, &H1, &H4, bytesServo(0), bytesHigh(0), bytesLow(0)}, 0, 6)
         End With
 
 
