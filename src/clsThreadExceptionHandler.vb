@@ -18,15 +18,15 @@ Public Class clsThreadExceptionHandler
 
     Public Function ExceptionScrubber(ByVal e As Exception) As String
 
-        Dim stringBuilder As String
-        stringBuilder = Now & " -------------------START DEBUG OUPUT---------------------" & vbNewLine
+        Dim debugOutput As String
+        debugOutput = Now & " -------------------START DEBUG OUPUT---------------------" & vbNewLine
 
         'add in the debuger information
         Dim i As Integer = 0
         ' The loop includes debugBufferSize itself, so debugBuffer must hold debugBufferSize + 1
         ' entries.
         For i = 0 To debugBufferSize
-            stringBuilder = stringBuilder & debugBuffer(i)
+            debugOutput = debugOutput & debugBuffer(i)
         Next
 
         ' From here on, a failing line is skipped whole. A null InnerException or a missing
@@ -41,7 +41,7 @@ Public Class clsThreadExceptionHandler
         ' Line breaks become <br> to match the separators used throughout the report body.
         reportDetails += "<br><br>Settings: " + (My.Computer.FileSystem.ReadAllText(modINIFile.strINIFilePath & "settings.ini")).Replace(vbNewLine, "<br>")
 
-        reportDetails += "<br><br>" + stringBuilder.Replace(vbNewLine, "<br>")
+        reportDetails += "<br><br>" + debugOutput.Replace(vbNewLine, "<br>")
 
         Return reportDetails
 

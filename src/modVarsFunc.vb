@@ -534,7 +534,7 @@ Module modVarsFunc
             data.Add("MailHTML", HTML)
             Dim response = wb.UploadValues("http://www.crashreports.example/MBsendcrash.php", data)
             ' Chr(13) puts the response on a new line. The reply bytes are decoded as ASCII.
-            DebugWriteLine("Response received was :" & Chr(13) & "" & System.Text.Encoding.ASCII.GetString(response))
+            DebugWriteLine("Response received was :" & Chr(13) & System.Text.Encoding.ASCII.GetString(response))
         End Using
         Return True
     End Function
