@@ -14,7 +14,7 @@ Public Class clsTrackIR
     Dim oNPSmootherYaw As OptiTrack.NPSmoothing
     Dim oNPSmootherPitch As OptiTrack.NPSmoothing
     Dim oNPSmootherRoll As OptiTrack.NPSmoothing
-    Dim intLocSmooth As Double
+    Dim dblLocSmooth As Double
 
     Public valueX_Yaw_Temp As Double = 0
     Public valueY_Pitch_Temp As Double = 0
@@ -79,7 +79,7 @@ Public Class clsTrackIR
 
         ' This is a running-average weight. With intSmooth = 2 the weight is 6, so each new
         ' reading counts 1/7 and the old value 6/7. An intSmooth of 0 passes raw readings through.
-        intLocSmooth = intSmooth * 3
+        dblLocSmooth = intSmooth * 3
 
         oNewFrame = objCamera.GetFrame(0)
         FrameCount += 1
@@ -89,10 +89,10 @@ Public Class clsTrackIR
         oNPSmootherPitch.Update(oNPVector.Pitch, 0)
         oNPSmootherRoll.Update(oNPVector.Roll, 0)
 
-        dblRoll = ((dblRoll * intLocSmooth) + oNPVector.Roll) / (intLocSmooth + 1)
+        dblRoll = ((dblRoll * dblLocSmooth) + oNPVector.Roll) / (dblLocSmooth + 1)
         ' Pitch is subtracted, so dblPitch follows the negated sensor pitch.
-        dblPitch = ((dblPitch * intLocSmooth) - oNPVector.Pitch) / (intLocSmooth + 1)
-        dblYaw = ((dblYaw * intLocSmooth) + oNPVector.Yaw) / (intLocSmooth + 1)
+        dblPitch = ((dblPitch * dblLocSmooth) - oNPVector.Pitch) / (dblLocSmooth + 1)
+        dblYaw = ((dblYaw * dblLocSmooth) + oNPVector.Yaw) / (dblLocSmooth + 1)
 
         ' Axis values are recomputed only on even frames, and the display on every fourth frame.
         If FrameCount Mod 2 = 0 Then
@@ -205,11 +205,7 @@ Public Class clsTrackIR
         If tNewCam = -1 Then tNewCam = 0
 
         For Each cam In oCameraCollection
-            Dim tName As String
-
-            tName = cam.SerialNumber
-
-            sender.Items.Add(tName)
+            sender.Items.Add(cam.SerialNumber)
         Next
 
 
