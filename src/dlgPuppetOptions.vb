@@ -83,7 +83,7 @@ Public Class dlgPuppetOptions
         pValue(1).Enabled = frmMain.cmbCard.Text.Contains("LOR")
     End Sub
 
-    Private Sub txtMinX_Validating(sender As Object, e As CancelEventArgs) Handles txtMinX.Validating, txtMaxX.Validating, txtDfltX.Validating, _
+    Private Sub Limit_Validating(sender As Object, e As CancelEventArgs) Handles txtMinX.Validating, txtMaxX.Validating, txtDfltX.Validating, _
         txtMinY.Validating, txtMaxY.Validating, txtDfltY.Validating, txtMinZ.Validating, txtMaxZ.Validating, txtDfltZ.Validating, txtMinJS1.Validating, _
         txtMaxJS1.Validating, txtDfltJS1.Validating, txtMinJS2.Validating, txtMaxJS2.Validating, txtDfltJS2.Validating, txtMinJS3.Validating, txtMaxJS3.Validating, _
         txtDfltJS3.Validating, txtMinJSB1.Validating, txtMaxJSB1.Validating, txtMinJSB2.Validating, txtMaxJSB2.Validating, _

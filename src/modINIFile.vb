@@ -21,7 +21,7 @@ Module modINIFile
         Dim intStr As Integer = strReturnedString.Length
         ' The call returns the count of characters copied, excluding the terminating null, so Left
         ' drops the null and the leftover padding.
-        Dim intRetVal As Long = GetPrivateProfileString(strSection, strKey, strDefault, strReturnedString, intStr, strINIFilePath + strINIFileName)
+        Dim intRetVal As Integer = GetPrivateProfileString(strSection, strKey, strDefault, strReturnedString, intStr, strINIFilePath + strINIFileName)
         'retorns the number of characters copied to the buffer (or zero if it reached the end)
 
         Return Left(strReturnedString, intRetVal)

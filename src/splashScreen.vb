@@ -1,6 +1,6 @@
 Public NotInheritable Class splashScreen
 
-    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub splashScreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Show the application's version.
         Version.Text = System.String.Format("Version {0}", My.Application.Info.Version.ToString)
 
