@@ -521,7 +521,6 @@ Public Class clsServoControl
 
         ' This is a little messy.
         ' 1st determine the value of the lowwer byte.
-        ' 2nd if the value is > 127 subtract 128 (high bit)
 
         For n As Integer = 6 To 11
             ' lowBit(6) is never set and stays 0. The loop below weights it 1, so lowVal is always
